@@ -4,6 +4,9 @@ Imports System.Web.SessionState
 Public Class [Global]
     Inherits System.Web.HttpApplication
 
+    'the data set, connection and adapters in modCommon are shared: one request at a time uses them
+    Private Shared DataInUse As New System.Threading.SemaphoreSlim(1)
+
     Sub Application_Start(ByVal sender As Object, ByVal e As EventArgs)
         ' Fires when the application is started
         ServerDataPath = Server.MapPath("~/data/")
@@ -23,6 +26,11 @@ Public Class [Global]
 
     Sub Application_BeginRequest(ByVal sender As Object, ByVal e As EventArgs)
         ' Fires at the beginning of each request
+        DataInUse.Wait()
+    End Sub
+
+    Sub Application_EndRequest(ByVal sender As Object, ByVal e As EventArgs)
+        DataInUse.Release()
     End Sub
 
     Sub Application_AuthenticateRequest(ByVal sender As Object, ByVal e As EventArgs)

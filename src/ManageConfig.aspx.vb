@@ -2,6 +2,8 @@ Public Partial Class ManageConfig
     Inherits ManageBasePage
 
     Private TableName As String = "Config"
+    'the password box shows this in place of a stored password, which stays while it comes back
+    Private PasswordUnchanged As String = "(unchanged)"
     Dim DR As DataRow
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -20,7 +22,7 @@ Public Partial Class ManageConfig
         txtDirectoryTitle.Text = DR("DirectoryTitle")
         ddlColors.SelectedValue = DR("DirectoryTitleColor")
         txtLogoImage.Text = DR("LogoImage")
-        txtAdminPassword.Attributes.Add("value", DR("AdminPassword").ToString)
+        txtAdminPassword.Attributes.Add("value", If(DR("AdminPassword").ToString = "", "", PasswordUnchanged))
         cbShowPeople.Checked = DR("ShowPeople")
         cbShowDepts.Checked = DR("ShowDepts")
         cbShowVendors.Checked = DR("ShowVendors")
@@ -43,7 +45,7 @@ Public Partial Class ManageConfig
         DR("DirectoryTitle") = txtDirectoryTitle.Text
         DR("DirectoryTitleColor") = ddlColors.SelectedValue
         DR("LogoImage") = txtLogoImage.Text
-        DR("AdminPassword") = txtAdminPassword.Text
+        If txtAdminPassword.Text <> PasswordUnchanged Then DR("AdminPassword") = txtAdminPassword.Text
         DR("ShowPeople") = cbShowPeople.Checked
         DR("ShowDepts") = cbShowDepts.Checked
         DR("ShowVendors") = cbShowVendors.Checked

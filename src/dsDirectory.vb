@@ -1,6 +1,6 @@
 ''' <summary>
-''' The directory's data: the six tables that GetData fills, each keyed on ID, so that a Fill
-''' refreshes the rows already held and the command builders can write changes back.
+''' The directory's data: the six tables that GetData fills, each keyed on ID, so that rows are
+''' found by their key and the command builders can write changes back.
 ''' </summary>
 Public Class dsDirectory
     Inherits DataSet

@@ -52,6 +52,7 @@ Public Module modCommon
             End If
         Catch ex As Exception
             'some kind of error opening the file (something is wrong)
+            FileClose(1)
             '>> USE DEFAULT DATABASE
             sTempDBFileName = "Data.mdb"
         End Try
@@ -92,6 +93,8 @@ Public Module modCommon
         cbVendorTypes = New OleDbCommandBuilder(daVendorTypes)
         cbLinks = New OleDbCommandBuilder(daLinks)
 
+        'the rows of the file read before go, so that only this file's rows are shown and saved
+        dsDirectory1.Clear()
         daConfig.Fill(dsDirectory1, "Config")
         daPeople.Fill(dsDirectory1, "People")
         daDepts.Fill(dsDirectory1, "Departments")

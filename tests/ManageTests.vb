@@ -61,7 +61,11 @@ Public Class ManageTests
             Dim visitor As New Browser(Site)
             Assert.Contains("id=""txtPassword""", visitor.Get("ManageConfig.aspx"))
             Assert.Contains("Wrong password", visitor.Post("cmdLogin", "txtPassword", "guess"))
-            Assert.Contains("id=""txtDirectoryTitle""", visitor.Post("cmdLogin", "txtPassword", "secret"))
+            Dim page = visitor.Post("cmdLogin", "txtPassword", "secret")
+            Assert.Contains("id=""txtDirectoryTitle""", page)
+            Assert.DoesNotContain("secret", page)
+            visitor.Post("cmdSave", "txtDirectoryTitle", "Password Kept")
+            Assert.Contains("id=""txtPassword""", New Browser(Site).Get("ManageConfig.aspx"))
         Finally
             admin.Get("ManageConfig.aspx")
             admin.Post("cmdLogin", "txtPassword", "secret")

@@ -15,6 +15,10 @@ Public Class SiteTests
 
     <Fact>
     Public Sub ANewSessionUsesTheDatabaseThatDBFileToUseNames()
+        Dim before As New Browser(Site)
+        before.Get("ManageConfig.aspx")
+        Site.Sql("INSERT INTO Departments (Name) VALUES ('Only In Data')")
+        before.Post("cmdReload")
         File.WriteAllText(Site.Data("DBFileToUse.txt"), "Other.mdb")
         Try
             Dim browser As New Browser(Site)
@@ -23,8 +27,10 @@ Public Class SiteTests
             browser.Post("cmdSave", "txtDirectoryTitle", "Other Directory")
             Assert.Equal("Other Directory", Site.Sql("SELECT DirectoryTitle FROM Config", "Other.mdb"))
             Assert.NotEqual("Other Directory", Site.Sql("SELECT DirectoryTitle FROM Config"))
+            Assert.DoesNotContain("Only In Data", browser.Get("ManageDepts.aspx"))
         Finally
             File.Delete(Site.Data("DBFileToUse.txt"))
+            Site.Sql("DELETE FROM Departments WHERE Name = 'Only In Data'")
             Call New Browser(Site).Get("About.aspx")
         End Try
     End Sub
@@ -81,6 +87,19 @@ Public Class SiteTests
         Assert.Equal("Saved Title|1", Site.Sql("SELECT DirectoryTitle || '|' || ShowPeople FROM Config"))
         Site.Sql("UPDATE Config SET DirectoryTitle = 'Edited On Disk'")
         Assert.Contains("value=""Edited On Disk""", browser.Post("cmdReload"))
+    End Sub
+
+    <Fact>
+    Public Sub ManageConfigSavesFromManySessionsAtOnce()
+        Dim sessions = Enumerable.Range(0, 8).Select(Function(i) New Browser(Site)).ToList()
+        sessions.ForEach(Sub(session) session.Get("ManageConfig.aspx"))
+        Parallel.ForEach(sessions, Sub(session)
+                                       For i = 1 To 3
+                                           session.Post("cmdSave", "txtDirectoryTitle", "Busy")
+                                       Next
+                                   End Sub)
+        sessions(0).Post("cmdSave", "txtDirectoryTitle", "Saved After")
+        Assert.Equal("Saved After", Site.Sql("SELECT DirectoryTitle FROM Config"))
     End Sub
 
     <Fact>
