@@ -35,7 +35,6 @@ Public Module modCommon
 
     Public Function GetDBFileToUse() As String
         Dim sTempDBFileName As String = ""
-        Dim strError As String
         Dim sTempDBFileNameExt As String = ""
         Dim sStructureDB1 As String
 
@@ -67,8 +66,7 @@ Public Module modCommon
             End If
         Catch ex As Exception
             'can't open the file or can't write it
-            strError = ""
-            Return strError
+            Return ""
         End Try
 
         Return sNewDBFilePath
