@@ -5,9 +5,9 @@ Public Partial Class About
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         If Not Page.IsPostBack Then
-            lblAppName.Text = "Company Directory"
-            lblCopyright.Text = "©Copyright Privitra Systems"
-            lblVersion.Text = "version 2.0.1"
+            lblAppName.Text = AppTitle
+            lblCopyright.Text = "©Copyright " & AppCompany
+            lblVersion.Text = "version " & AppVersion
         End If
     End Sub
 

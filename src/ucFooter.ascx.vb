@@ -4,10 +4,10 @@ Partial Public Class ucFooter
     Inherits System.Web.UI.UserControl
 
     Private Sub Page_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        hlAppTitle.Text = "Company Directory"
+        hlAppTitle.Text = AppTitle
 
         hlAppTitle.NavigateUrl = "About.aspx"
-        hlCompany.Text = "©Copyright Privitra Systems"
+        hlCompany.Text = "©Copyright " & AppCompany
         hlCompany.NavigateUrl = "http://www.privitrasystems.example"
 
         lblRegisteredTo.Text = LicensedTo
